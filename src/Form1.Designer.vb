@@ -1,0 +1,55 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents frmSetIP As System.Windows.Forms.GroupBox
+    Public WithEvents pBar As System.Windows.Forms.ProgressBar
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+    Public WithEvents pb2 As System.Windows.Forms.ProgressBar
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents _lblU_5 As System.Windows.Forms.Label
+    Public WithEvents _lblU_4 As System.Windows.Forms.Label
+    Public WithEvents _lblU_3 As System.Windows.Forms.Label
+    Public WithEvents frameV2 As System.Windows.Forms.GroupBox
+    Public WithEvents cmdGet As System.Windows.Forms.Button
+    Public WithEvents HScroll_Renamed As System.Windows.Forms.HScrollBar
+    Public WithEvents TimerRequest As System.Windows.Forms.Timer
+    Public WithEvents _StatusBar1_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _StatusBar1_Panel2 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _StatusBar1_Panel3 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents StatusBar1 As System.Windows.Forms.StatusStrip
+    Public WithEvents lblSpeed As System.Windows.Forms.Label
+    Public WithEvents FrameSpeed As System.Windows.Forms.GroupBox
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Public WithEvents Timer2 As System.Windows.Forms.Timer
+    Public WithEvents Timer1 As System.Windows.Forms.Timer
+    Public WithEvents frameGraph As System.Windows.Forms.GroupBox
+    Public WithEvents comGraph As System.Windows.Forms.ComboBox
+    Public WithEvents frameGraphSelect As System.Windows.Forms.GroupBox
+    Public WithEvents _lblA_0 As System.Windows.Forms.Label
+    Public WithEvents _lblA_1 As System.Windows.Forms.Label
+    Public WithEvents _lblA_2 As System.Windows.Forms.Label
+    Public WithEvents frameAmps As System.Windows.Forms.GroupBox
+    Public WithEvents _lblFreq_0 As System.Windows.Forms.Label
+    Public WithEvents frameFreq As System.Windows.Forms.GroupBox
+    Public WithEvents _lblKW_0 As System.Windows.Forms.Label
+    Public WithEvents frameKW As System.Windows.Forms.GroupBox
+    Public WithEvents cmdDisconnect As System.Windows.Forms.Button
+    Public WithEvents cmdConnect As System.Windows.Forms.Button
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents _lblU_2 As System.Windows.Forms.Label
+    Public WithEvents _lblU_1 As System.Windows.Forms.Label
+    Public WithEvents _lblU_0 As System.Windows.Forms.Label
+    Public WithEvents frameV As System.Windows.Forms.GroupBox
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents lblTime As System.Windows.Forms.Label
+    Public WithEvents lblHCMPointer As System.Windows.Forms.Label
+    Public WithEvents lblCount As System.Windows.Forms.Label
+    Public WithEvents lblPage As System.Windows.Forms.Label
+    Public WithEvents Image1 As System.Windows.Forms.PictureBox
+    Public WithEvents lblA As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents lblFreq As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents lblKW As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents lblU As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+End Class
