@@ -162,6 +162,8 @@ Partial Friend Class Form1
     Dim gcF As Color
     Dim gcW As Color
     Dim doonce As Boolean
+    Dim d As Integer
+    Dim gChartRow, gChartColumn, imaxRecords As Integer
 
 
 End Class

@@ -159,7 +159,7 @@ handler:
     Public Function myTimer() As Single
 
 
-        myTimer = DateDiff(DateInterval.Second, gNow, Now)
+        myTimer = DateDiff(DateInterval.Second, CDate(gNow), Now)
     End Function
 
     Function GetMacAddress() As String
