@@ -631,11 +631,11 @@ ErrorHandler:
         lblU(2).Text = VB6.Format((gV(7) / 10), "##0.0")
         value3 = value3 & lblU(2).Text & ","
         lblU(5).Text = VB6.Format((gV(13) / 10), "##0.0")
-        value3 = value3 & lblU(3).Text & ","
+        value3 = value3 & lblU(5).Text & ","
         lblU(4).Text = VB6.Format((gV(14) / 10), "##0.0")
         value3 = value3 & lblU(4).Text & ","
         lblU(3).Text = VB6.Format((gV(15) / 10), "##0.0")
-        value3 = value3 & lblU(5).Text & ","
+        value3 = value3 & lblU(3).Text & ","
         lblA(0).Text = VB6.Format((gV(8) / 10), "##0.0")
         value3 = value3 & lblA(0).Text & ","
         lblA(1).Text = VB6.Format((gV(9) / 10), "##0.0")

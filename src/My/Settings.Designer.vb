@@ -13,6 +13,14 @@ Namespace My
             End Get
         End Property
 
+        ' Mono writes a setting that still holds its default as an empty value, and an empty Color
+        ' reads back as Color.Empty: giving each value back to itself makes Save write it out.
+        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each value As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                value.PropertyValue = value.PropertyValue
+            Next
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("400")> _
         Public Property LineScale() As Single

@@ -1,0 +1,145 @@
+Imports System.IO
+Imports System.Threading
+Imports System.Windows.Forms
+
+''' <summary>
+''' Runs the program's forms on one thread with a message loop, as the program runs them, answers
+''' the modal boxes that a test expects, and keeps the program's C:/Results in a folder of its own.
+''' </summary>
+Module UI
+
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "loadview-tests-" & Process.GetCurrentProcess().Id)
+    Public ReadOnly Results As String = Path.Combine(Folder, "C:/Results")
+    Private host As Control
+    Private ReadOnly expected As New List(Of KeyValuePair(Of String, Action(Of Form)))
+
+    Private Sub Start()
+        If host IsNot Nothing Then Exit Sub
+        Directory.CreateDirectory(Results)
+        Directory.SetCurrentDirectory(Folder)
+        File.WriteAllText(Path.Combine(Results, "ACIP.txt"), "127.0.0.1" & vbCrLf)
+        Dim ready As New ManualResetEvent(False)
+        Dim loop_ As New Thread(Sub()
+                                    Dim created As New Control()
+                                    Dim handle As IntPtr = created.Handle
+                                    Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+                                    AddHandler timer.Tick, AddressOf AnswerBoxes
+                                    timer.Start()
+                                    host = created
+                                    ready.Set()
+                                    Application.Run()
+                                End Sub)
+        loop_.SetApartmentState(ApartmentState.STA)
+        loop_.IsBackground = True
+        loop_.Start()
+        ready.WaitOne()
+        Run(Sub() LoadView.My.MySettings.Default.Reset())
+    End Sub
+
+    Public Function Run(Of T)(ByVal work As Func(Of T)) As T
+        Start()
+        If Not host.InvokeRequired Then Return work()
+        Dim call_ As IAsyncResult = host.BeginInvoke(work)
+        If Not call_.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("the program is still busy; open: " & OpenTitles())
+        Return CType(host.EndInvoke(call_), T)
+    End Function
+
+    Public Sub Run(ByVal work As Action)
+        Run(Function()
+                work()
+                Return True
+            End Function)
+    End Sub
+
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do
+            If Run(condition) Then Return True
+            If Now > until Then Return False
+            Thread.Sleep(100)
+        Loop
+    End Function
+
+    ''' <summary>When a form with this title shows, do this with it (once).</summary>
+    Public Sub Expect(ByVal title As String, ByVal answer As Action(Of Form))
+        SyncLock expected
+            expected.Add(New KeyValuePair(Of String, Action(Of Form))(title, answer))
+        End SyncLock
+    End Sub
+
+    ''' <summary>When a form with this title shows, click its button with this caption.</summary>
+    Public Sub Expect(ByVal title As String, ByVal button As String)
+        Expect(title, Sub(form) Click(form, button))
+    End Sub
+
+    Public Sub Click(ByVal parent As Control, ByVal caption As String)
+        For Each child As Control In parent.Controls
+            If TypeOf child Is Button AndAlso child.Text.Replace("&", "") = caption Then
+                CType(child, Button).PerformClick()
+                Exit Sub
+            End If
+            If child.Controls.Count > 0 Then Click(child, caption)
+        Next
+    End Sub
+
+    ''' <summary>Whether every expected box has shown and been answered.</summary>
+    Public Function Answered() As Boolean
+        SyncLock expected
+            Return expected.Count = 0
+        End SyncLock
+    End Function
+
+    Private Sub AnswerBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not form.Visible Then Continue For
+            Dim answer As Action(Of Form) = Nothing
+            SyncLock expected
+                Dim index As Integer = expected.FindIndex(Function(x) x.Key = form.Text)
+                If index >= 0 Then
+                    answer = expected(index).Value
+                    expected.RemoveAt(index)
+                End If
+            End SyncLock
+            If answer IsNot Nothing Then host.BeginInvoke(answer, form)
+        Next
+    End Sub
+
+    Private Function OpenTitles() As String
+        Return String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
+    End Function
+
+    ''' <summary>
+    ''' A fresh main window, made and shown as the program makes it; the forms of the last test are
+    ''' disposed first, and its unregistered notice is answered.
+    ''' </summary>
+    Public Function StartMain() As LoadView.Form1
+        SyncLock expected
+            expected.Clear()
+        End SyncLock
+        Expect("Please Register", "OK")
+        Return Run(Function()
+                       Dim forms As LoadView.My.MyProject.MyForms = LoadView.My.MyProject.Forms
+                       forms.Form1.Winsock1.Close()
+                       For Each form As Reflection.PropertyInfo In forms.GetType().GetProperties()
+                           If GetType(Form).IsAssignableFrom(form.PropertyType) Then form.SetValue(forms, Nothing)
+                       Next
+                       forms.Form1.Show()
+                       Return forms.Form1
+                   End Function)
+    End Function
+
+    ''' <summary>Starts the load-bank stand-in on port 2200 with these readings.</summary>
+    Public Function StartLoadBank(ByVal readings As String) As Process
+        Start()
+        Dim list As String = Path.Combine(Folder, "readings.txt")
+        File.WriteAllText(list, readings)
+        Dim exe As String = Path.Combine(Path.GetDirectoryName(GetType(UI).Assembly.Location), "LoadBank.exe")
+        Dim info As New ProcessStartInfo("mono", """" & exe & """ """ & list & """")
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        Dim bank As Process = Process.Start(info)
+        bank.StandardOutput.ReadLine()
+        Return bank
+    End Function
+
+End Module
