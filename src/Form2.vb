@@ -36,8 +36,8 @@ Friend Partial Class Form2
         ' time.
         gDirRoot = "C:"
 		Drive1.Drive = Strings.Left(gDirRoot, 2)
-		Dir1.Path = gDirRoot + "\results"
-		File1.Path = gDirRoot + "\results"
+		Dir1.Path = gDirRoot + "/Results"
+		File1.Path = gDirRoot + "/Results"
 		txtExportText.Text = "MyName.txt"
         txtExportCSV.Text = "MyName.csv"
         If (mode = 0) Then
@@ -68,7 +68,7 @@ Friend Partial Class Form2
     Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
         done1 = False
         Dim FileName As String
-        FileName = Trim(File1.Path) & "\" & Trim(txtExportText.Text)
+        FileName = Trim(File1.Path) & "/" & Trim(txtExportText.Text)
         If (mode = 0) Then
             Form1.StatusBar1.Items.Item(2).Text = "Writing " & txtExportText.Text
             exportData(FileName)
@@ -93,7 +93,7 @@ Friend Partial Class Form2
         done1 = False
         Dim filename As String
 
-        filename = Trim(File1.Path) & "\" & Trim(txtExportText.Text)
+        filename = Trim(File1.Path) & "/" & Trim(txtExportText.Text)
         Dim s As String
         Form3.txtData.LoadFile(filename, RichTextBoxStreamType.PlainText)
         s = Form3.txtData.Text
@@ -145,7 +145,7 @@ Friend Partial Class Form2
             If response = MsgBoxResult.No Then Exit Sub
         End If
         Dim FileNameCSV As String
-        FileNameCSV = Trim(File1.Path) & "\" & Trim(txtExportCSV.Text)
+        FileNameCSV = Trim(File1.Path) & "/" & Trim(txtExportCSV.Text)
         found = Dir(FileNameCSV)
         If found <> "" Then
             response = MsgBox(found & " Exists. Overwrite?", MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton2, "Saving File")
@@ -158,13 +158,13 @@ Friend Partial Class Form2
         ' If a copy fails, the method exits without a message; a failed CSV copy leaves the text
         ' copy already made.
         Try
-            FileCopy(left, "C:/results/" + txtExportText.Text)
+            FileCopy(left, "C:/Results/" + txtExportText.Text)
         Catch ex As System.Exception
             Exit Sub
         End Try
         left = "C:/Results/AC_Result_" + Trim(fnum) + ".csv"
         Try
-            FileCopy(left, "C:/results/" + txtExportCSV.Text)
+            FileCopy(left, "C:/Results/" + txtExportCSV.Text)
         Catch ex As System.Exception
             Exit Sub
         End Try

@@ -29,6 +29,10 @@ Module UI
                                     ready.Set()
                                     Application.Run()
                                 End Sub)
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                          host.BeginInvoke(New Action(AddressOf Application.ExitThread))
+                                                          loop_.Join(5000)
+                                                      End Sub
         loop_.SetApartmentState(ApartmentState.STA)
         loop_.IsBackground = True
         loop_.Start()
@@ -100,12 +104,18 @@ Module UI
                     expected.RemoveAt(index)
                 End If
             End SyncLock
-            If answer IsNot Nothing Then host.BeginInvoke(answer, form)
+            If answer Is Nothing Then Continue For
+            ' The dialogs fill themselves in when activated; where the window manager has not
+            ' given a box the focus, it is activated as a click on it would.
+            If form IsNot Form.ActiveForm Then
+                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {EventArgs.Empty})
+            End If
+            host.BeginInvoke(answer, form)
         Next
     End Sub
 
     Private Function OpenTitles() As String
-        Return String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
+        Return String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & " [" & f.Text & "]")) & "; active: " & If(Form.ActiveForm Is Nothing, "none", Form.ActiveForm.Name)
     End Function
 
     ''' <summary>

@@ -1,0 +1,87 @@
+Imports System.IO
+Imports Xunit
+
+Public Class FileTests
+
+    ''' <summary>A record as the program logs it: time stamp, then the eleven words in tenths.</summary>
+    Private Shared Function Record(ByVal seconds As Integer, ByVal volts As Integer) As String
+        Dim words() As Integer = {volts, volts + 1, volts + 2, 100, 110, 120, 70, 500, volts \ 2, volts \ 2 + 1, volts \ 2 + 2}
+        Return seconds.ToString("X8") & String.Concat(words.Select(Function(w) w.ToString("X4"))) & "0000"
+    End Function
+
+    Private Shared Sub Write(ByVal name As String, ByVal text As String)
+        File.WriteAllText(Path.Combine(Results, name), text)
+    End Sub
+
+    Private Shared Function Read(ByVal name As String) As String
+        Return File.ReadAllText(Path.Combine(Results, name))
+    End Function
+
+    <Fact>
+    Public Sub SaveFileCopiesTheCurrentResultFilesAndAsksBeforeOverwriting()
+        Dim main As LoadView.Form1 = StartMain()
+        Run(Sub()
+                Write("ACCount.txt", "40" & vbLf)
+                Write("AC_Result_40.txt", Record(1, 2300) & vbLf)
+                Write("AC_Result_40.csv", "Seconds,Ln1 Volts" & vbLf & "000001,230.0" & vbLf)
+                Write("Kept.txt", "old")
+            End Sub)
+        Dim listed As String = Nothing, named As String = Nothing
+        Expect("Save File", Sub(form)
+                                Dim save As LoadView.Form2 = CType(form, LoadView.Form2)
+                                listed = String.Join(",", save.File1.Items.Cast(Of String))
+                                named = save.txtExportText.Text & "," & save.txtExportCSV.Text
+                                save.txtExportText.Text = "Copy.txt"
+                                save.txtExportCSV.Text = "Copy.csv"
+                                Click(form, "Save")
+                            End Sub)
+        Expect("Saving File", "OK")
+        Run(Sub() main.mnuSave.PerformClick())
+        Assert.True(Answered())
+        Assert.Contains("AC_Result_40.txt", listed.Split(","c))
+        Assert.Equal("AC_Result_40.txt,AC_Result_40.csv", named)
+        Assert.Equal(Read("AC_Result_40.txt"), Read("Copy.txt"))
+        Assert.Equal(Read("AC_Result_40.csv"), Read("Copy.csv"))
+
+        Expect("Save File", Sub(form)
+                                Dim save As LoadView.Form2 = CType(form, LoadView.Form2)
+                                save.txtExportText.Text = "Kept.txt"
+                                save.txtExportCSV.Text = "Kept.csv"
+                                Click(form, "Save")
+                            End Sub)
+        Expect("Saving File", "No")
+        Run(Sub() main.mnuSave.PerformClick())
+        Assert.True(Answered())
+        Assert.Equal("old", Read("Kept.txt"))
+        Assert.False(File.Exists(Path.Combine(Results, "Kept.csv")))
+    End Sub
+
+    <Fact>
+    Public Sub ReadFileReplaysAResultFileIntoTheLabelsAndTheChart()
+        Dim main As LoadView.Form1 = StartMain()
+        Dim records() As String = Enumerable.Range(1, 6).Select(Function(i) Record(i, 2300 + i * 10)).ToArray()
+        Run(Sub() Write("AC_Result_41.txt", String.Join(vbLf, records) & vbLf))
+        Expect("Read File", Sub(form)
+                                Dim read As LoadView.Form2 = CType(form, LoadView.Form2)
+                                read.File1.SelectedItem = "AC_Result_41.txt"
+                                Click(form, "Read")
+                            End Sub)
+        Run(Sub() main.mnuRead.PerformClick())
+        Assert.True(Answered())
+        Run(Sub()
+                Dim rows As Integer = main.chartArray.Count
+                Assert.InRange(rows, 3, 5)
+                For i As Integer = 0 To rows - 1
+                    Dim volts As Double = 230 + (i + 1)
+                    Assert.Equal((i + 1).ToString("000000") & "," & volts.ToString("0.0") & "," & (volts + 0.1).ToString("0.0"),
+                                 main.chartArray(i).ToString().Substring(0, 18))
+                Next
+                Assert.Equal((230 + rows).ToString("0.0"), main._lblU_0.Text)
+                Dim curve As ZedGraph.CurveItem = main.Zg4.GraphPane.CurveList(0)
+                Assert.Equal(rows - 1, curve.Points.Count)
+                Assert.Equal(232.0, curve.Points(0).Y)
+                Assert.Equal(2.0, curve.Points(0).X)
+            End Sub)
+    End Sub
+
+End Class
