@@ -60,10 +60,10 @@ Public Class FileTests
     Public Sub ReadFileReplaysAResultFileIntoTheLabelsAndTheChart()
         Dim main As LoadView.Form1 = StartMain()
         Dim records() As String = Enumerable.Range(1, 6).Select(Function(i) Record(i, 2300 + i * 10)).ToArray()
-        Run(Sub() Write("AC_Result_41.txt", String.Join(vbLf, records) & vbLf))
+        Run(Sub() Write("AC_Result_90.txt", String.Join(vbLf, records) & vbLf))
         Expect("Read File", Sub(form)
                                 Dim read As LoadView.Form2 = CType(form, LoadView.Form2)
-                                read.File1.SelectedItem = "AC_Result_41.txt"
+                                read.File1.SelectedItem = "AC_Result_90.txt"
                                 Click(form, "Read")
                             End Sub)
         Run(Sub() main.mnuRead.PerformClick())
