@@ -21,6 +21,7 @@ Friend Class frmAbout
         Me.AcceptButton = cmdOK
         Me.ClientSize = New System.Drawing.Size(270, 100)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Name = "frmAbout"
         Me.Text = "About " & My.Application.Info.Title
     End Sub
 

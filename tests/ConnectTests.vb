@@ -24,8 +24,7 @@ Public Class ConnectTests
 
     ''' <summary>Connects through the menu, answering Save as a new file with this button.</summary>
     Private Shared Function Connect(ByVal newFile As String) As LoadView.Form1
-        Dim main As LoadView.Form1 = StartMain()
-        Run(Sub() LoadView.My.MySettings.Default.LastConnectedDate = Date.Today.ToLongDateString)
+        Dim main As LoadView.Form1 = StartMain(Sub() LoadView.My.MySettings.Default.LastConnectedDate = Date.Today.ToLongDateString)
         Expect("LoadView", newFile)
         Run(Sub() main.ConnectToolStripMenuItem.PerformClick())
         Return main
@@ -38,7 +37,6 @@ Public Class ConnectTests
             Dim main As LoadView.Form1 = StartMain()
             Dim number As Integer = FileNumber() + 1
             Dim csv As String = "AC_Result_" & number & ".csv"
-            Run(Sub() LoadView.My.MySettings.Default.LastConnectedDate = "")
             Expect("Engineers Details", Sub(form)
                                             Dim details As LoadView.Engineers = CType(form, LoadView.Engineers)
                                             details.txtName.Text = "Ann Tester"
@@ -109,6 +107,27 @@ Public Class ConnectTests
         Assert.True(WaitFor(Function() main.StatusBar1.Items(0).Text = "Server Closed Connection"))
         Run(Sub() main.ConnectToolStripMenuItem.PerformClick())
         Assert.True(WaitFor(Function() main.StatusBar1.Items(0).Text = "Socket Busy. Please Re-Try"))
+    End Sub
+
+    <Fact>
+    Public Sub SetIPPanelSavesTheAddressAndConnects()
+        Dim bank As Process = StartLoadBank(String.Join(vbLf, Readings))
+        Dim main As LoadView.Form1 = StartMain()
+        Try
+            Expect("LoadView", "No")
+            Run(Sub()
+                    Raise(main.UserControl11, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Alt Or Keys.Shift Or Keys.H))
+                    Assert.True(main.frmSetIP.Visible)
+                    main.txtIP.Text = "localhost"
+                    main.cmdSetIP.PerformClick()
+                End Sub)
+            Assert.Equal("localhost", Lines("ACIP.txt")(0))
+            Assert.True(WaitFor(Function() main.Winsock1.GetState = Winsock_Control.WinsockStates.Connected))
+        Finally
+            Run(Sub() main.DisconnectToolStripMenuItem.PerformClick())
+            bank.Kill()
+            File.WriteAllText(Path.Combine(Results, "ACIP.txt"), "127.0.0.1" & vbCrLf)
+        End Try
     End Sub
 
     <Fact>

@@ -3,12 +3,6 @@ Imports Xunit
 
 Public Class FileTests
 
-    ''' <summary>A record as the program logs it: time stamp, then the eleven words in tenths.</summary>
-    Private Shared Function Record(ByVal seconds As Integer, ByVal volts As Integer) As String
-        Dim words() As Integer = {volts, volts + 1, volts + 2, 100, 110, 120, 70, 500, volts \ 2, volts \ 2 + 1, volts \ 2 + 2}
-        Return seconds.ToString("X8") & String.Concat(words.Select(Function(w) w.ToString("X4"))) & "0000"
-    End Function
-
     Private Shared Sub Write(ByVal name As String, ByVal text As String)
         File.WriteAllText(Path.Combine(Results, name), text)
     End Sub
@@ -27,10 +21,10 @@ Public Class FileTests
                 Write("Kept.txt", "old")
             End Sub)
         Dim listed As String = Nothing, named As String = Nothing
-        Expect("Save File", Sub(form)
+        Expect("Form2", Sub(form)
                                 Dim save As LoadView.Form2 = CType(form, LoadView.Form2)
                                 listed = String.Join(",", save.File1.Items.Cast(Of String))
-                                named = save.txtExportText.Text & "," & save.txtExportCSV.Text
+                                named = form.Text & ": " & save.txtExportText.Text & "," & save.txtExportCSV.Text
                                 save.txtExportText.Text = "Copy.txt"
                                 save.txtExportCSV.Text = "Copy.csv"
                                 Click(form, "Save")
@@ -39,11 +33,11 @@ Public Class FileTests
         Run(Sub() main.mnuSave.PerformClick())
         Assert.True(Answered())
         Assert.Contains("AC_Result_40.txt", listed.Split(","c))
-        Assert.Equal("AC_Result_40.txt,AC_Result_40.csv", named)
+        Assert.Equal("Save File: AC_Result_40.txt,AC_Result_40.csv", named)
         Assert.Equal(Read("AC_Result_40.txt"), Read("Copy.txt"))
         Assert.Equal(Read("AC_Result_40.csv"), Read("Copy.csv"))
 
-        Expect("Save File", Sub(form)
+        Expect("Form2", Sub(form)
                                 Dim save As LoadView.Form2 = CType(form, LoadView.Form2)
                                 save.txtExportText.Text = "Kept.txt"
                                 save.txtExportCSV.Text = "Kept.csv"
@@ -61,13 +55,15 @@ Public Class FileTests
         Dim main As LoadView.Form1 = StartMain()
         Dim records() As String = Enumerable.Range(1, 6).Select(Function(i) Record(i, 2300 + i * 10)).ToArray()
         Run(Sub() Write("AC_Result_90.txt", String.Join(vbLf, records) & vbLf))
-        Expect("Read File", Sub(form)
+        Dim title As String = Nothing
+        Expect("Form2", Sub(form)
                                 Dim read As LoadView.Form2 = CType(form, LoadView.Form2)
+                                title = form.Text
                                 read.File1.SelectedItem = "AC_Result_90.txt"
                                 Click(form, "Read")
                             End Sub)
         Run(Sub() main.mnuRead.PerformClick())
-        Assert.True(Answered())
+        Assert.Equal("Read File", title)
         Run(Sub()
                 Dim rows As Integer = main.chartArray.Count
                 Assert.InRange(rows, 3, 5)

@@ -7,11 +7,10 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainWindowLoadsSettingsColoursAndIPAndSaysUnregistered()
-        Run(Sub()
-                LoadView.My.MySettings.Default.LineScale = 321
-                LoadView.My.MySettings.Default.Power = Color.Teal
-            End Sub)
-        Dim main As LoadView.Form1 = StartMain()
+        Dim main As LoadView.Form1 = StartMain(Sub()
+                                                   LoadView.My.MySettings.Default.LineScale = 321
+                                                   LoadView.My.MySettings.Default.Power = Color.Teal
+                                               End Sub)
         Run(Sub()
                 Assert.EndsWith("(Unregistered Version)", main.Text)
                 Assert.Equal("127.0.0.1", main.txtIP.Text)

@@ -37,7 +37,6 @@ Module UI
         loop_.IsBackground = True
         loop_.Start()
         ready.WaitOne()
-        Run(Sub() LoadView.My.MySettings.Default.Reset())
     End Sub
 
     Public Function Run(Of T)(ByVal work As Func(Of T)) As T
@@ -64,7 +63,7 @@ Module UI
         Loop
     End Function
 
-    ''' <summary>When a form with this title shows, do this with it (once).</summary>
+    ''' <summary>When a form with this title or name shows, do this with it (once).</summary>
     Public Sub Expect(ByVal title As String, ByVal answer As Action(Of Form))
         SyncLock expected
             expected.Add(New KeyValuePair(Of String, Action(Of Form))(title, answer))
@@ -98,18 +97,16 @@ Module UI
             If Not form.Visible Then Continue For
             Dim answer As Action(Of Form) = Nothing
             SyncLock expected
-                Dim index As Integer = expected.FindIndex(Function(x) x.Key = form.Text)
+                Dim index As Integer = expected.FindIndex(Function(x) x.Key = form.Text OrElse x.Key = form.Name)
                 If index >= 0 Then
                     answer = expected(index).Value
                     expected.RemoveAt(index)
                 End If
             End SyncLock
             If answer Is Nothing Then Continue For
-            ' The dialogs fill themselves in when activated; where the window manager has not
-            ' given a box the focus, it is activated as a click on it would.
-            If form IsNot Form.ActiveForm Then
-                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {EventArgs.Empty})
-            End If
+            ' The dialogs fill themselves in when activated, so each box is activated first, as a
+            ' click on it would, whether or not the window manager has done so yet.
+            Raise(form, "OnActivated", EventArgs.Empty)
             host.BeginInvoke(answer, form)
         Next
     End Sub
@@ -119,10 +116,11 @@ Module UI
     End Function
 
     ''' <summary>
-    ''' A fresh main window, made and shown as the program makes it; the forms of the last test are
-    ''' disposed first, and its unregistered notice is answered.
+    ''' A fresh main window, made and shown as the program makes it, on the default settings as
+    ''' changed by setup; the forms of the last test are disposed first, and its unregistered notice
+    ''' is answered.
     ''' </summary>
-    Public Function StartMain() As LoadView.Form1
+    Public Function StartMain(Optional ByVal setup As Action = Nothing) As LoadView.Form1
         SyncLock expected
             expected.Clear()
         End SyncLock
@@ -133,10 +131,23 @@ Module UI
                        For Each form As Reflection.PropertyInfo In forms.GetType().GetProperties()
                            If GetType(Form).IsAssignableFrom(form.PropertyType) Then form.SetValue(forms, Nothing)
                        Next
+                       LoadView.My.MySettings.Default.Reset()
+                       If setup IsNot Nothing Then setup()
                        forms.Form1.Show()
                        Return forms.Form1
                    End Function)
     End Function
+
+    ''' <summary>A record as the program logs it: time stamp, then the eleven words in tenths.</summary>
+    Public Function Record(ByVal seconds As Integer, ByVal volts As Integer) As String
+        Dim words() As Integer = {volts, volts + 1, volts + 2, 100, 110, 120, 70, 500, volts \ 2, volts \ 2 + 1, volts \ 2 + 2}
+        Return seconds.ToString("X8") & String.Concat(words.Select(Function(w) w.ToString("X4"))) & "0000"
+    End Function
+
+    ''' <summary>Raises a control's event as a click or a key press on it would.</summary>
+    Public Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
 
     ''' <summary>Starts the load-bank stand-in on port 2200 with these readings.</summary>
     Public Function StartLoadBank(ByVal readings As String) As Process
