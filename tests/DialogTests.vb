@@ -19,7 +19,7 @@ Public Class DialogTests
     Public Sub SetGraphScaleStoresTheScaleThatTheNextDrawingUses()
         Dim main As LoadView.Form1 = WithRecords()
         Dim shown As String = Nothing
-        Expect("Set Graph Scale", Sub(form)
+        Expect("DialogSet", Sub(form)
                                       Dim scale As LoadView.DialogSet = CType(form, LoadView.DialogSet)
                                       shown = form.Text & ": " & scale.txtSetting.Text & " " & scale.txtMinSetting.Text
                                       scale.txtSetting.Text = "500"
@@ -41,7 +41,7 @@ Public Class DialogTests
     Public Sub SetGraphScaleRefusesBadEntriesAndTakesUseAutoAndResetGraph()
         Dim main As LoadView.Form1 = WithRecords()
         Dim refused As New List(Of Boolean)
-        Expect("Set Graph Scale", Sub(form)
+        Expect("DialogSet", Sub(form)
                                       Dim scale As LoadView.DialogSet = CType(form, LoadView.DialogSet)
                                       For Each entry As String() In {New String() {"abc", "0"}, New String() {"400", "x"}, New String() {"300", "300"}}
                                           Expect("Settings", "OK")
