@@ -4,14 +4,11 @@ Public Class ChartTests
 
     <Fact>
     Public Sub TabsKeysAndLineButtonsPickTheChartDrawn()
-        Dim main As LoadView.Form1 = StartMain()
+        Dim main As LoadView.Form1 = WithRecords()
         Dim titles() As String = {"Line Voltage/Time", "Phase Voltage/Time", "Current/Time", "Power/Time", "Freq/Time"}
         Run(Sub()
-                ' Three records replayed as Read File replays them, which leaves Form2 in read mode.
+                ' Read File leaves Form2 in read mode, in which a click on a tab draws its chart.
                 LoadView.My.MyProject.Forms.Form2.mode = 1
-                For i As Integer = 1 To 3
-                    main.processMessage(Record(i, 2300 + i * 10), True, i = 1, 1, 1)
-                Next
                 For tab As Integer = 1 To 5
                     main.TabControl1.SelectedIndex = tab
                     Raise(main.TabControl1, "OnClick", EventArgs.Empty)

@@ -4,17 +4,6 @@ Public Class DialogTests
 
     Private Shared ReadOnly Settings As LoadView.My.MySettings = LoadView.My.MySettings.Default
 
-    ''' <summary>A main window with three records replayed, ready to be drawn.</summary>
-    Private Shared Function WithRecords() As LoadView.Form1
-        Dim main As LoadView.Form1 = StartMain()
-        Run(Sub()
-                For i As Integer = 1 To 3
-                    main.processMessage(Record(i, 2300 + i * 10), True, i = 1, 1, 1)
-                Next
-            End Sub)
-        Return main
-    End Function
-
     <Fact>
     Public Sub SetGraphScaleStoresTheScaleThatTheNextDrawingUses()
         Dim main As LoadView.Form1 = WithRecords()

@@ -144,6 +144,17 @@ Module UI
         Return seconds.ToString("X8") & String.Concat(words.Select(Function(w) w.ToString("X4"))) & "0000"
     End Function
 
+    ''' <summary>A fresh main window with three records replayed into it as Read File replays them.</summary>
+    Public Function WithRecords() As LoadView.Form1
+        Dim main As LoadView.Form1 = StartMain()
+        Run(Sub()
+                For i As Integer = 1 To 3
+                    main.processMessage(Record(i, 2300 + i * 10), True, i = 1, 1, 1)
+                Next
+            End Sub)
+        Return main
+    End Function
+
     ''' <summary>Raises a control's event as a click or a key press on it would.</summary>
     Public Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
         control.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
