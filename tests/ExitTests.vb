@@ -1,11 +1,10 @@
-Imports System.IO
 Imports Xunit
 
 Public Class ExitTests
 
     <Theory, InlineData("exit"), InlineData("close")>
     Public Sub ExitAndClosingTheWindowEndTheProgram(ByVal how As String)
-        Run(Sub() Directory.SetCurrentDirectory(Folder))
+        Start()
         Dim info As New ProcessStartInfo("mono", """" & GetType(ExitTests).Assembly.Location & """ " & how)
         info.UseShellExecute = False
         Dim program As Process = Process.Start(info)

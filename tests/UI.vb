@@ -13,7 +13,8 @@ Module UI
     Private host As Control
     Private ReadOnly expected As New List(Of KeyValuePair(Of String, Action(Of Form)))
 
-    Private Sub Start()
+    ''' <summary>Starts the UI thread and the tests' working folder, once.</summary>
+    Public Sub Start()
         If host IsNot Nothing Then Exit Sub
         Directory.CreateDirectory(Results)
         Directory.SetCurrentDirectory(Folder)
@@ -75,15 +76,17 @@ Module UI
         Expect(title, Sub(form) Click(form, button))
     End Sub
 
-    Public Sub Click(ByVal parent As Control, ByVal caption As String)
+    ''' <summary>Clicks the first button with this caption on the control or inside it.</summary>
+    Public Function Click(ByVal parent As Control, ByVal caption As String) As Boolean
         For Each child As Control In parent.Controls
             If TypeOf child Is Button AndAlso child.Text.Replace("&", "") = caption Then
                 CType(child, Button).PerformClick()
-                Exit Sub
+                Return True
             End If
-            If child.Controls.Count > 0 Then Click(child, caption)
+            If Click(child, caption) Then Return True
         Next
-    End Sub
+        Return False
+    End Function
 
     ''' <summary>Whether every expected box has shown and been answered.</summary>
     Public Function Answered() As Boolean

@@ -2,7 +2,6 @@
 ' members that LoadView calls, doing real TCP through System.Net.Sockets. Its events are raised
 ' on the thread that called Connect, so the form's handlers may touch its controls.
 Imports System.ComponentModel
-Imports System.IO
 Imports System.Net.Sockets
 Imports System.Text
 Imports System.Threading
