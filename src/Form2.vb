@@ -31,9 +31,10 @@ Friend Partial Class Form2
     End Sub
 	Private Sub File1_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles File1.DoubleClick
 	End Sub
-	Private Sub Form2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+	Private Sub Form2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
         ' Activated runs whenever the form regains focus, so these paths and names are reset each
-        ' time.
+        ' time; VisibleChanged too, as Mono raises no Activated when Form2 opens again after closing
+        ' behind a message box.
         gDirRoot = "C:"
 		Drive1.Drive = Strings.Left(gDirRoot, 2)
 		Dir1.Path = gDirRoot + "/Results"

@@ -27,7 +27,9 @@ Public Class FileTests
                                 named = form.Text & ": " & save.txtExportText.Text & "," & save.txtExportCSV.Text
                                 save.txtExportText.Text = "Copy.txt"
                                 save.txtExportCSV.Text = "Copy.csv"
-                                Click(form, "Save")
+                                ' Pressed from the keyboard, as a user does: a PerformClick hides the fault below.
+                                save.OKButton.Focus()
+                                SendKeys.Send("{ENTER}")
                             End Sub)
         Expect("Saving File", "OK")
         Run(Sub() main.mnuSave.PerformClick())
@@ -36,6 +38,14 @@ Public Class FileTests
         Assert.Equal("Save File: AC_Result_40.txt,AC_Result_40.csv", named)
         Assert.Equal(Read("AC_Result_40.txt"), Read("Copy.txt"))
         Assert.Equal(Read("AC_Result_40.csv"), Read("Copy.csv"))
+        ' The box closed behind the "Saved" box opens again as the Read File box.
+        Dim shown As String = Nothing
+        Expect("Form2", Sub(form)
+                                shown = form.Text & ": " & CType(form, LoadView.Form2).OKButton.Text
+                                form.Close()
+                            End Sub)
+        Run(Sub() main.mnuRead.PerformClick())
+        Assert.Equal("Read File: &Read", shown)
 
         Expect("Form2", Sub(form)
                                 Dim save As LoadView.Form2 = CType(form, LoadView.Form2)

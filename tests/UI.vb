@@ -12,6 +12,7 @@ Module UI
     Public ReadOnly Results As String = Path.Combine(Folder, "C:/Results")
     Private host As Control
     Private ReadOnly expected As New List(Of KeyValuePair(Of String, Action(Of Form)))
+    Private ReadOnly shown As New Dictionary(Of Form, Date)
 
     ''' <summary>Starts the UI thread and the tests' working folder, once.</summary>
     Public Sub Start()
@@ -101,15 +102,15 @@ Module UI
             Dim answer As Action(Of Form) = Nothing
             SyncLock expected
                 Dim index As Integer = expected.FindIndex(Function(x) x.Key = form.Text OrElse x.Key = form.Name)
-                If index >= 0 Then
-                    answer = expected(index).Value
-                    expected.RemoveAt(index)
-                End If
+                If index < 0 Then Continue For
+                ' A box is answered as a user sees it: once the window manager has activated it, or
+                ' as it stands when it is still not active two seconds after it showed.
+                If Not shown.ContainsKey(form) Then shown(form) = Now
+                If Form.ActiveForm IsNot form AndAlso Now < shown(form).AddSeconds(2) Then Continue For
+                answer = expected(index).Value
+                expected.RemoveAt(index)
+                shown.Remove(form)
             End SyncLock
-            If answer Is Nothing Then Continue For
-            ' The dialogs fill themselves in when activated, so each box is activated first, as a
-            ' click on it would, whether or not the window manager has done so yet.
-            Raise(form, "OnActivated", EventArgs.Empty)
             host.BeginInvoke(answer, form)
         Next
     End Sub
