@@ -46,7 +46,7 @@ Partial Friend Class Form1
 			flashMode = 0
 			TimerRequest.Enabled = True
 			Timer2.Interval = 3000
-			timeText = CStr(TimeOfDay)
+			timeText = VB6.Format(TimeOfDay, "HH:mm:ss")
 			' This is the same hours/minutes/seconds arithmetic processMessage uses, so the
 			' offsets it computes count from this moment.
 			timeStart = (Val(VB.Mid(timeText, 1, 2))) * 3600
@@ -553,23 +553,23 @@ ErrorHandler:
 		spot = 1
 
         If noSave = False Then
-            timeText = CStr(TimeOfDay)
-            ' This converts the time text to seconds since midnight, which assumes hours, minutes
-            ' and seconds sit at character positions 1, 4 and 7. For example, 13:05:20 gives
-            ' 13*3600 + 5*60 + 20 = 47120.
+            timeText = VB6.Format(TimeOfDay, "HH:mm:ss")
+            ' This converts the time text, on a 24-hour clock whatever the culture, to seconds since
+            ' midnight from hours, minutes and seconds at character positions 1, 4 and 7. For
+            ' example, 13:05:20 gives 13*3600 + 5*60 + 20 = 47120.
             timeNow = (Val(VB.Mid(timeText, 1, 2))) * 3600
             timeNow = timeNow + (Val(VB.Mid(timeText, 4, 2))) * 60
             timeNow = timeNow + (Val(VB.Mid(timeText, 7, 2)))
             timeNow = timeNow - timeStart
-            ' The stamp is converted to hex before the midnight adjustment below, so the stamp
-            ' written into msg carries the unadjusted offset.
-            msgHex = Hex8(timeNow)
             ' The offset is negative once the clock passes midnight, because timeStart was taken
             ' on the previous day. pastMidnight counts how often this has happened.
             If timeNow < 0 Then 'past midnight
-                If pastMidnight = 0 Then timeNow = timeNow + 86400 - timeStart Else timeNow = timeNow + 86400
+                If pastMidnight = 0 Then timeNow = timeNow + 86400 Else timeNow = timeNow + 86400
                 pastMidnight = pastMidnight + 1
             End If
+            ' The stamp is converted to hex after the midnight adjustment, so the stamp written
+            ' into msg carries the same offset as the CSV row.
+            msgHex = Hex8(timeNow)
         End If
 
 		If len1 = 64 Or len1 = 56 Or len1 = 57 Then

@@ -22,6 +22,21 @@ Public Class ConnectTests
         Return CInt(Lines("ACCount.txt")(0))
     End Function
 
+    ''' <summary>Does this on the UI thread on a clock written with the AM/PM mark first, as some cultures write it.</summary>
+    Private Shared Sub OnAClockWithTheMarkFirst(ByVal work As Action)
+        Run(Sub()
+                Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                Dim clock As Globalization.CultureInfo = CType(Globalization.CultureInfo.GetCultureInfo("en-US").Clone(), Globalization.CultureInfo)
+                clock.DateTimeFormat.LongTimePattern = "tt h:mm:ss"
+                Threading.Thread.CurrentThread.CurrentCulture = clock
+                Try
+                    work()
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = culture
+                End Try
+            End Sub)
+    End Sub
+
     ''' <summary>Connects through the menu, answering Save as a new file with this button.</summary>
     Private Shared Function Connect(ByVal newFile As String) As LoadView.Form1
         Dim main As LoadView.Form1 = StartMain(Sub() LoadView.My.MySettings.Default.LastConnectedDate = Date.Today.ToLongDateString)
@@ -45,7 +60,7 @@ Public Class ConnectTests
                                             Click(form, "OK")
                                         End Sub)
             Expect("LoadView", "Yes")
-            Run(Sub() main.ConnectToolStripMenuItem.PerformClick())
+            OnAClockWithTheMarkFirst(Sub() main.ConnectToolStripMenuItem.PerformClick())
             Assert.True(WaitFor(Function() Rows(csv).Length >= 4, 30), "four records were not logged")
             Assert.Equal("Connected", Run(Function() main.StatusBar1.Items(0).Text))
             Run(Sub() main.DisconnectToolStripMenuItem.PerformClick())
@@ -57,6 +72,7 @@ Public Class ConnectTests
             Assert.Contains("Load:      Half load", header)
             Assert.Contains("Seconds,Ln1 Volts,Ln2 Volts,Ln3 Volts,Ph1 Volts,Ph2 Volts,Ph3 Volts,Cur1,Cur2,Cur3,kW,Freq", header)
             Dim logged() As String = Rows(csv)
+            Assert.InRange(CInt(logged(0).Substring(0, 6)), 0, 10)
             For Each row As String In logged
                 Assert.Contains(row.Substring(7), Readings)
             Next
@@ -148,6 +164,16 @@ Public Class ConnectTests
                 main.processMessage("0000003D0000", True, False, 1, 1)
                 Assert.Equal("230.5", main._lblU_0.Text)
             End Sub)
+        ' Live, past midnight: the session started an hour later by the clock, the day before.
+        Dim txt As String = Path.Combine(Results, "AC_Result_" & FileNumber() & ".txt")
+        Expect("LoadView", "No")
+        OnAClockWithTheMarkFirst(Sub()
+                                     timeStart = CInt(Math.Floor(Date.Now.TimeOfDay.TotalSeconds)) + 3600
+                                     main.processMessage(answer, False, False, 1, 1)
+                                     Dim seconds As Integer = CInt(main.chartArray(main.chartArray.Count - 1).ToString().Substring(0, 6))
+                                     Assert.InRange(seconds, 82800, 82802)
+                                     Assert.Equal(seconds, Convert.ToInt32(File.ReadAllLines(txt).Last().Substring(0, 8), 16))
+                                 End Sub)
     End Sub
 
 End Class
