@@ -60,7 +60,9 @@ Partial Friend Class Form1
             End If
 
             If flashMode = 3 Then
-                Static countMax As Integer
+                ' The flash holds records 0 to 32767: DataArrival reads a pointer of 32768 or more
+                ' as overflow.
+                Static countMax As Integer = 32767
 
                 ' Flash read-out runs at 500 ms per tick and drops back to 1000 ms once the
                 ' pointer passes HCMPointer or the overflow walk wraps.
@@ -204,9 +206,9 @@ errHand:
         fnum = gLastFileNumber
         If read0 = True Then fnum = 1
 
-        ' Once done1 is set, every later call returns gRow(row) straight from the cache, ignoring
-        ' asFile and read0, and the file is not read again.
-        If done1 = True Then
+        ' Once done1 is set, a call for a row returns gRow(row) straight from the cache, ignoring
+        ' read0; a call for the row count reads the file again.
+        If done1 = True And asFile = False Then
             msg = gRow(row)
             readLastFile = msg
             Exit Function
@@ -267,10 +269,11 @@ errHand:
         End If
         Exit Function
 errHand:
-        ' Errors 76 and 53 mean path or file not found: a counter of 1 and a one-line
-        ' AC_Result_1.txt are written so the next start finds files, and the function returns
-        ' without a value.
+        ' Errors 76 and 53 mean path or file not found: when file 1 is missing, a counter of 1 and a
+        ' one-line AC_Result_1.txt are written so the next start finds files; a later missing file
+        ' leaves the counter and files as they are. The function returns without a value.
         If Err.Number = 76 Or Err.Number = 53 Then
+            If fnum <> 1 Then Exit Function
 
             FileOpen(3, ("C:/Results/ACCount.txt"), OpenMode.Output)
 
@@ -575,7 +578,8 @@ errHand:
         Dim tempValue As Color
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tempValue = ColorDialog1.Color
-
+        Else
+            Exit Sub
         End If
         ' L, P and C share the Line1 setting, so a colour chosen in any of these views applies to
         ' all three; W and F keep their own settings.
@@ -623,7 +627,8 @@ errHand:
         Dim tempValue As Color
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tempValue = ColorDialog1.Color
-
+        Else
+            Exit Sub
         End If
         ' Only line charts have a second line; for other chart types the settings are saved
         ' unchanged.
@@ -665,7 +670,8 @@ errHand:
         Dim tempValue As Color
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tempValue = ColorDialog1.Color
-
+        Else
+            Exit Sub
         End If
         Select Case gChartType
             Case "L"c
@@ -678,6 +684,7 @@ errHand:
                 My.Settings.Line3 = tempValue
                 gcP3 = tempValue
                 gcL3 = tempValue
+                gcC3 = tempValue
 
             Case "C"c
                 My.Settings.Line3 = tempValue

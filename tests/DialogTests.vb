@@ -80,7 +80,17 @@ Public Class DialogTests
                 Assert.Equal(Color.Navy, main._lblKW_0.BackColor)
                 Assert.Equal(Color.Navy, Settings.Power)
                 Assert.Equal(Color.Orange, main._lblU_0.BackColor)
+                gChartType = "L"c
             End Sub)
+        ' Cancel keeps each line's colour.
+        Dim before() As Color = Run(Function() {Settings.Line1, Settings.Line2, Settings.Line3})
+        For Each line As ToolStripMenuItem In {main.Line1ToolStripMenuItem1, main.Line2ToolStripMenuItem1, main.Line3ToolStripMenuItem1}
+            Expect("Color", "Cancel")
+            Run(Sub() line.PerformClick())
+        Next
+        Assert.True(Answered())
+        Assert.Equal(before, Run(Function() {Settings.Line1, Settings.Line2, Settings.Line3}))
+        Assert.Equal(Color.Orange, Run(Function() main._lblU_0.BackColor))
     End Sub
 
     <Fact>
