@@ -20,13 +20,19 @@ Public Class DialogSet
             Exit Sub
         End Try
 
-        ' A minimum at or above the maximum is rejected unless the minimum is zero, so 0 and 0
-        ' (automatic scaling) passes while 10 and 10 does not.
+        ' A minimum at or above the maximum is rejected unless both are zero, so 0 and 0
+        ' (automatic scaling) passes while 10 and 10, or 0 and -5, does not.
         If (tempflm >= tempfl) Then
-            If (tempflm <> 0) Then
+            If (tempflm <> 0 Or tempfl <> 0) Then
                 MsgBox("Maximun needs to be higher than minimum", , "Settings")
                 Exit Sub
             End If
+        End If
+
+        ' Use Auto stores a zero maximum.
+        If chkAuto.Checked Then
+            tempfl = 0
+            txtSetting.Text = "0"
         End If
 
         ' An unrecognised chart type stores nothing, but the dialog still saves and closes with
@@ -59,11 +65,6 @@ Public Class DialogSet
                 gsFm = tempflm
         End Select
 
-        If chkAuto.Checked Then
-            tempfl = 0
-            txtSetting.Text = "0"
-        End If
-
         tempfl = 0
         
         My.Settings.Save()
@@ -88,9 +89,10 @@ Public Class DialogSet
     End Sub
 
     ''' <summary>
-    ''' This runs every time the dialog gains focus, so it reloads both text boxes from the globals.
+    ''' This runs every time the dialog is shown, so it reloads both text boxes from the globals;
+    ''' an entry survives a refusing message box.
     ''' </summary>
-    Private Sub DialogSet_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub DialogSet_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
 
         Dim tempfl As Single = 0.0
         Dim tempflm As Single = 0.0

@@ -105,11 +105,11 @@ Public Class DialogSym
     End Sub
 
     ''' <summary>
-    ''' Activated fires whenever the form regains focus, not only when it opens, so switching away
-    ''' and back resets unsaved clicks to the stored codes. A code not listed here changes no button
-    ''' and leaves the previous check.
+    ''' Runs whenever the form is shown, so it opens on the stored codes, and switching away and
+    ''' back keeps unsaved clicks. A code not listed here changes no button and leaves the previous
+    ''' check.
     ''' </summary>
-    Private Sub DialogSym_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub DialogSym_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If (gLine1Symbol = 3) Then
             rbcircle1.Checked = True
         End If

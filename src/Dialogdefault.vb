@@ -1,12 +1,16 @@
 Public Class Dialogdefault
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        ' CSng throws on empty or non-numeric text; settings assigned before the failing box stay
-        ' changed in memory, but Save is never reached.
+        ' Every box is checked before any setting changes, kW too, as Set Graph to Default reads it
+        ' as a number.
+        If Not (IsNumeric(txtMaxCurrent.Text) And IsNumeric(txtMaxFrequency.Text) And IsNumeric(txtMaxLineVolts.Text) And IsNumeric(txtMaxkW.Text) And IsNumeric(txtMaxPhaseVolts.Text)) Then
+            MsgBox("Not a valid entry", , "Settings")
+            Exit Sub
+        End If
         My.Settings.defaultCurrent = CSng(txtMaxCurrent.Text)
         My.Settings.defaultFreq = CSng(txtMaxFrequency.Text)
         My.Settings.defaultLine = CSng(txtMaxLineVolts.Text)
-        ' kW takes the raw text, unchecked.
+        ' kW keeps the text as typed.
         My.Settings.defaultkW = txtMaxkW.Text
         My.Settings.defaultPhase = CSng(txtMaxPhaseVolts.Text)
         My.Settings.Save()

@@ -38,10 +38,10 @@ Public Class Engineers
     End Sub
 
     ''' <summary>
-    ''' Runs each time the dialog regains focus, not only on first show, so every field is refilled
-    ''' from the shared values and edits made before OK are replaced.
+    ''' Runs each time the dialog is shown, so every field is filled from the shared values; edits
+    ''' made before OK survive switching to another window and back.
     ''' </summary>
-    Private Sub Engineers_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub Engineers_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         lblNote1.Text = gSpare1
         lblNote2.Text = gSpare2
         lblNote3.Text = gSpare3

@@ -103,6 +103,7 @@ Public Class DialogTests
                                           symbols.rbdiamond1.Checked = True
                                           symbols.rbplus2.Checked = True
                                           symbols.rbnone3.Checked = True
+                                          Raise(form, "OnActivated", EventArgs.Empty)
                                           Click(form, "OK")
                                       End Sub)
         Run(Sub() main.SetGraphSymbolsToolStripMenuItem1.PerformClick())
@@ -120,15 +121,21 @@ Public Class DialogTests
     <Fact>
     Public Sub DefaultScalesAreStoredAndSetGraphToDefaultAndResetGraphApplyThem()
         Dim main As LoadView.Form1 = StartMain()
-        Dim shown As String = Nothing
+        Dim shown As String = Nothing, refused As Boolean
         Expect("Default Settings", Sub(form)
                                        Dim defaults As LoadView.Dialogdefault = CType(form, LoadView.Dialogdefault)
                                        shown = defaults.txtMaxLineVolts.Text & " " & defaults.txtMaxkW.Text
                                        defaults.txtMaxLineVolts.Text = "300"
+                                       defaults.txtMaxPhaseVolts.Text = "abc"
+                                       Expect("Settings", "OK")
+                                       Click(form, "OK")
+                                       refused = form.Visible AndAlso Answered() AndAlso Settings.defaultLine = 400
+                                       defaults.txtMaxPhaseVolts.Text = "400"
                                        Click(form, "OK")
                                    End Sub)
         Run(Sub() main.SetDefaultScalesToolStripMenuItem.PerformClick())
         Assert.Equal("400 1000", shown)
+        Assert.True(refused)
         Run(Sub()
                 Assert.Equal(300.0F, Settings.defaultLine)
                 main.SetGraphToDefaultToolStripMenuItem.PerformClick()
@@ -146,6 +153,7 @@ Public Class DialogTests
                                         Dim details As LoadView.Engineers = CType(form, LoadView.Engineers)
                                         details.txtName.Text = "Bo Smith"
                                         details.txtSite.Text = "Dock 4"
+                                        Raise(form, "OnActivated", EventArgs.Empty)
                                         Click(form, "Todays Date")
                                         Click(form, "OK")
                                     End Sub)
