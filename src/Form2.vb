@@ -31,10 +31,9 @@ Friend Partial Class Form2
     End Sub
 	Private Sub File1_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles File1.DoubleClick
 	End Sub
-	Private Sub Form2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
-        ' Activated runs whenever the form regains focus, so these paths and names are reset each
-        ' time; VisibleChanged too, as Mono raises no Activated when Form2 opens again after closing
-        ' behind a message box.
+	Private Sub Form2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.VisibleChanged
+        ' These paths and names are reset each time the form is shown, and only then, so a name
+        ' typed before a message box or a switch to another window is kept.
         gDirRoot = "C:"
 		Drive1.Drive = Strings.Left(gDirRoot, 2)
 		Dir1.Path = gDirRoot + "/Results"
@@ -96,7 +95,12 @@ Friend Partial Class Form2
 
         filename = Trim(File1.Path) & "/" & Trim(txtExportText.Text)
         Dim s As String
-        Form3.txtData.LoadFile(filename, RichTextBoxStreamType.PlainText)
+        Try
+            Form3.txtData.LoadFile(filename, RichTextBoxStreamType.PlainText)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Opening File")
+            Exit Sub
+        End Try
         s = Form3.txtData.Text
         Dim tlen As Long
         tlen = s.Length
@@ -111,10 +115,9 @@ Friend Partial Class Form2
         ' Cleared first so the loaded lines replace the chart data rather than adding to it.
         Form1.chartArray.Clear()
         Dim i As Integer
-        ' The last two pieces from the split are never passed on, which drops the empty piece
-        ' after a final line feed; with fewer than three pieces nothing is parsed. A line that
-        ' throws is skipped so the rest still load.
-        For i = 0 To rdlen - 3
+        ' Every piece from the split is passed on. A line that throws, such as the empty piece
+        ' after a final line feed, is skipped so the rest still load.
+        For i = 0 To rdlen - 1
             Try
                 If (i = 0) Then
                     ' Only the first line is passed True as the third argument.
@@ -156,17 +159,19 @@ Friend Partial Class Form2
         fnum = Form1.getLastFileNumber()
         left = "C:/Results/AC_Result_" + Trim(fnum) + ".txt"
 
-        ' If a copy fails, the method exits without a message; a failed CSV copy leaves the text
-        ' copy already made.
+        ' The copies go to the chosen folder. If a copy fails, the method says why and exits; a
+        ' failed CSV copy leaves the text copy already made.
         Try
-            FileCopy(left, "C:/Results/" + txtExportText.Text)
+            FileCopy(left, FileName)
         Catch ex As System.Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Saving File")
             Exit Sub
         End Try
         left = "C:/Results/AC_Result_" + Trim(fnum) + ".csv"
         Try
-            FileCopy(left, "C:/Results/" + txtExportCSV.Text)
+            FileCopy(left, FileNameCSV)
         Catch ex As System.Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Saving File")
             Exit Sub
         End Try
 
@@ -192,6 +197,11 @@ Friend Partial Class Form2
             Exit Sub
         End If
 
+        If Strings.Right(FileName, 3) <> "txt" Then
+            MsgBox("File must be a text file", MsgBoxStyle.Exclamation, "Wrong File Type")
+            Exit Sub
+        End If
+
         fnum = Form1.getLastFileNumber() + 1
         ' File number 3 must not be open elsewhere when this runs.
         FileOpen(3, "C:/Results/ACCount.txt", OpenMode.Output)
@@ -200,11 +210,6 @@ Friend Partial Class Form2
         FileClose(3)
 
         left = "C:/Results/AC_Result_" + Trim(fnum) + ".txt"
-
-        If Strings.Right(FileName, 3) <> "txt" Then
-            MsgBox("File must be a text file", MsgBoxStyle.Exclamation, "Wrong File Type")
-            Exit Sub
-        End If
         ' When gReadFileMode is set, the file is read in place and not copied into the results
         ' folder.
         If gReadFileMode = False Then

@@ -19,14 +19,18 @@ Public Class FileTests
                 Write("AC_Result_40.txt", Record(1, 2300) & vbLf)
                 Write("AC_Result_40.csv", "Seconds,Ln1 Volts" & vbLf & "000001,230.0" & vbLf)
                 Write("Kept.txt", "old")
+                Directory.CreateDirectory(Path.Combine(Results, "Saved"))
             End Sub)
         Dim listed As String = Nothing, named As String = Nothing
         Expect("Form2", Sub(form)
                                 Dim save As LoadView.Form2 = CType(form, LoadView.Form2)
                                 listed = String.Join(",", save.File1.Items.Cast(Of String))
                                 named = form.Text & ": " & save.txtExportText.Text & "," & save.txtExportCSV.Text
+                                save.Dir1.Path = "C:/Results/Saved"
                                 save.txtExportText.Text = "Copy.txt"
                                 save.txtExportCSV.Text = "Copy.csv"
+                                ' The box is activated again, as after a switch to another window.
+                                Raise(form, "OnActivated", EventArgs.Empty)
                                 ' Pressed from the keyboard, as a user does: a PerformClick hides the fault below.
                                 save.OKButton.Focus()
                                 SendKeys.Send("{ENTER}")
@@ -36,8 +40,9 @@ Public Class FileTests
         Assert.True(Answered())
         Assert.Contains("AC_Result_40.txt", listed.Split(","c))
         Assert.Equal("Save File: AC_Result_40.txt,AC_Result_40.csv", named)
-        Assert.Equal(Read("AC_Result_40.txt"), Read("Copy.txt"))
-        Assert.Equal(Read("AC_Result_40.csv"), Read("Copy.csv"))
+        Assert.Equal(Read("AC_Result_40.txt"), Read("Saved/Copy.txt"))
+        Assert.Equal(Read("AC_Result_40.csv"), Read("Saved/Copy.csv"))
+        Assert.False(File.Exists(Path.Combine(Results, "Copy.txt")))
         ' The box closed behind the "Saved" box opens again as the Read File box.
         Dim shown As String = Nothing
         Expect("Form2", Sub(form)
@@ -58,6 +63,18 @@ Public Class FileTests
         Assert.True(Answered())
         Assert.Equal("old", Read("Kept.txt"))
         Assert.False(File.Exists(Path.Combine(Results, "Kept.csv")))
+
+        ' A current result file that is missing is reported, not passed over.
+        Run(Sub() File.Delete(Path.Combine(Results, "AC_Result_40.csv")))
+        Expect("Form2", Sub(form)
+                                CType(form, LoadView.Form2).txtExportText.Text = "Half.txt"
+                                CType(form, LoadView.Form2).txtExportCSV.Text = "Half.csv"
+                                Click(form, "Save")
+                            End Sub)
+        Expect("Saving File", "OK")
+        Run(Sub() main.mnuSave.PerformClick())
+        Assert.True(Answered())
+        Assert.False(File.Exists(Path.Combine(Results, "Half.csv")))
     End Sub
 
     <Fact>
@@ -76,7 +93,7 @@ Public Class FileTests
         Assert.Equal("Read File", title)
         Run(Sub()
                 Dim rows As Integer = main.chartArray.Count
-                Assert.InRange(rows, 3, 5)
+                Assert.Equal(6, rows)
                 For i As Integer = 0 To rows - 1
                     Dim volts As Double = 230 + (i + 1)
                     Assert.Equal((i + 1).ToString("000000") & "," & volts.ToString("0.0") & "," & (volts + 0.1).ToString("0.0"),
@@ -88,6 +105,14 @@ Public Class FileTests
                 Assert.Equal(232.0, curve.Points(0).Y)
                 Assert.Equal(2.0, curve.Points(0).X)
             End Sub)
+        ' A name that does not exist is reported, and the program goes on.
+        Expect("Form2", Sub(form)
+                                CType(form, LoadView.Form2).txtExportText.Text = "Missing.txt"
+                                Click(form, "Read")
+                            End Sub)
+        Expect("Opening File", "OK")
+        Run(Sub() main.mnuRead.PerformClick())
+        Assert.True(Answered())
     End Sub
 
 End Class

@@ -89,7 +89,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     End Class
 
-    ''' <summary>Lists the folders under Path and raises Change when Path changes.</summary>
+    ''' <summary>Lists the folders under Path, opens one on a double click and raises Change when Path changes.</summary>
     Public Class DirListBox
         Inherits ListBox
 
@@ -113,6 +113,12 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
                 RaiseEvent Change(Me, EventArgs.Empty)
             End Set
         End Property
+
+        ''' <summary>A double click opens the folder clicked, as a user picks a folder.</summary>
+        Protected Overrides Sub OnDoubleClick(ByVal e As EventArgs)
+            MyBase.OnDoubleClick(e)
+            If SelectedItem IsNot Nothing Then Path = IO.Path.Combine(folder, CStr(SelectedItem))
+        End Sub
 
     End Class
 
