@@ -564,7 +564,7 @@ ErrorHandler:
             ' The offset is negative once the clock passes midnight, because timeStart was taken
             ' on the previous day. pastMidnight counts how often this has happened.
             If timeNow < 0 Then 'past midnight
-                If pastMidnight = 0 Then timeNow = timeNow + 86400 Else timeNow = timeNow + 86400
+                timeNow = timeNow + 86400
                 pastMidnight = pastMidnight + 1
             End If
             ' The stamp is converted to hex after the midnight adjustment, so the stamp written
