@@ -92,7 +92,7 @@ Public Class DialogSet
     ''' This runs every time the dialog is shown, so it reloads both text boxes from the globals;
     ''' an entry survives a refusing message box.
     ''' </summary>
-    Private Sub DialogSet_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+    Private Sub DialogSet_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
 
         Dim tempfl As Single = 0.0
         Dim tempflm As Single = 0.0

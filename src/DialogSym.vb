@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Lets the user pick a marker code for each of three lines. The codes in OK_Button_Click and
-''' DialogSym_Activated must match pair for pair, or a saved choice reopens on a different button.
+''' DialogSym_VisibleChanged must match pair for pair, or a saved choice reopens on a different button.
 ''' </summary>
 Public Class DialogSym
 
@@ -109,7 +109,7 @@ Public Class DialogSym
     ''' back keeps unsaved clicks. A code not listed here changes no button and leaves the previous
     ''' check.
     ''' </summary>
-    Private Sub DialogSym_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub DialogSym_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If (gLine1Symbol = 3) Then
             rbcircle1.Checked = True
         End If

@@ -41,7 +41,7 @@ Public Class Engineers
     ''' Runs each time the dialog is shown, so every field is filled from the shared values; edits
     ''' made before OK survive switching to another window and back.
     ''' </summary>
-    Private Sub Engineers_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub Engineers_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         lblNote1.Text = gSpare1
         lblNote2.Text = gSpare2
         lblNote3.Text = gSpare3

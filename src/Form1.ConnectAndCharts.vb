@@ -278,8 +278,8 @@ Partial Friend Class Form1
         If useLabel = True Then
             'create new chart here
             Dim curve As ZedGraph.LineItem
-            Dim barLine2 As ZedGraph.LineItem
-            Dim barLine3 As ZedGraph.LineItem
+            Dim curve2 As ZedGraph.LineItem
+            Dim curve3 As ZedGraph.LineItem
 
             If rbL1.Checked = True Or rbL123.Checked = True Then
                 curve = myPane.AddCurve(seriesLabel1, list1, Line1Colour, Line1Sym)
@@ -305,14 +305,14 @@ Partial Friend Class Form1
             End If
             If SingleChart = False Then
                 If rbL2.Checked = True Or rbL123.Checked = True Then
-                    barLine2 = myPane.AddCurve(seriesLabel2, list2, Line2Colour, Line2Sym)
-                    barLine2.Line.Width = 2.0F
-                    barLine2.Symbol.Size = 4.0F
+                    curve2 = myPane.AddCurve(seriesLabel2, list2, Line2Colour, Line2Sym)
+                    curve2.Line.Width = 2.0F
+                    curve2.Symbol.Size = 4.0F
                 End If
                 If rbL3.Checked = True Or rbL123.Checked = True Then
-                    barLine3 = myPane.AddCurve(seriesLabel3, list3, Line3Colour, Line3Sym)
-                    barLine3.Line.Width = 2.0F
-                    barLine3.Symbol.Size = 4.0F
+                    curve3 = myPane.AddCurve(seriesLabel3, list3, Line3Colour, Line3Sym)
+                    curve3.Line.Width = 2.0F
+                    curve3.Symbol.Size = 4.0F
                 End If
             End If
         End If ' useLabel

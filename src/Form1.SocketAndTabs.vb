@@ -123,26 +123,24 @@ Partial Class Form1
     Private Sub UserControl11_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UserControl11.KeyDown
 
 
-        Dim shiftKey, ctrtlKey, altKey As Object
+        Dim shiftKey, ctrlKey, altKey As Object
         Dim i As Short
-        Dim gKEY As Short
         i = e.KeyCode
-        gKEY = e.KeyData \ &H10000 ' Gets the modifier portion.
-        shiftKey = (gKEY And 1) > 0  ' 1 = SHIFT.
-        ctrtlKey = (gKEY And 4) > 0 ' 4 = CTRL.
-        altKey = (gKEY And 2) > 0 ' 2 = ALT.
+        shiftKey = e.Shift
+        ctrlKey = e.Control
+        altKey = e.Alt
 
         Select Case i
 
             Case Keys.H
 
-                If altKey And shiftKey And ctrtlKey Then
+                If altKey And shiftKey And ctrlKey Then
                     frmSetIP.Visible = True
 
                 End If
             Case Keys.E
 
-                If altKey Then
+                If ctrlKey Then
 
                     TabControl1.SelectTab(TabPage1)
                     TabControl1_Click(0, EventArgs.Empty)
@@ -150,14 +148,14 @@ Partial Class Form1
 
             Case Keys.V
 
-                If altKey Then
+                If ctrlKey Then
                     TabControl1.SelectTab(TabPage2)
                     TabControl1_Click(0, EventArgs.Empty)
                 End If
 
             Case Keys.P
 
-                If altKey Then
+                If ctrlKey Then
                     TabControl1.SelectTab(TabPage3)
                     TabControl1_Click(0, EventArgs.Empty)
 
@@ -165,7 +163,7 @@ Partial Class Form1
 
             Case Keys.C
 
-                If altKey Then
+                If ctrlKey Then
                     TabControl1.SelectTab(TabPage4)
                     TabControl1_Click(0, EventArgs.Empty)
 
@@ -173,7 +171,7 @@ Partial Class Form1
 
             Case Keys.K
 
-                If altKey Then
+                If ctrlKey Then
                     TabControl1.SelectTab(TabPage5)
                     TabControl1_Click(0, EventArgs.Empty)
 
@@ -181,7 +179,7 @@ Partial Class Form1
 
             Case Keys.F
 
-                If altKey Then
+                If ctrlKey Then
                     TabControl1.SelectTab(TabPage6)
                     TabControl1_Click(0, EventArgs.Empty)
 

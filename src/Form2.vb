@@ -31,7 +31,7 @@ Friend Partial Class Form2
     End Sub
 	Private Sub File1_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles File1.DoubleClick
 	End Sub
-	Private Sub Form2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.VisibleChanged
+	Private Sub Form2_VisibleChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.VisibleChanged
         ' These paths and names are reset each time the form is shown, and only then, so a name
         ' typed before a message box or a switch to another window is kept.
         gDirRoot = "C:"
