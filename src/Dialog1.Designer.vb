@@ -18,7 +18,7 @@ Partial Class Dialog1
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
 	Public ToolTip1 As System.Windows.Forms.ToolTip
-	Public WithEvents CancelButton_Renamed As System.Windows.Forms.Button
+	Public WithEvents CloseButton As System.Windows.Forms.Button
 	Public WithEvents OKButton As System.Windows.Forms.Button
 	Public WithEvents Label1 As System.Windows.Forms.Label
 	'NOTE: The following procedure is required by the Windows Form Designer
@@ -28,7 +28,7 @@ Partial Class Dialog1
 		Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Dialog1))
 		Me.components = New System.ComponentModel.Container()
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
-		Me.CancelButton_Renamed = New System.Windows.Forms.Button()
+		Me.CloseButton = New System.Windows.Forms.Button()
 		Me.OKButton = New System.Windows.Forms.Button()
 		Me.Label1 = New System.Windows.Forms.Label()
 		Me.SuspendLayout()
@@ -52,19 +52,19 @@ Partial Class Dialog1
 		Me.HelpButton = False
 		Me.WindowState = System.Windows.Forms.FormWindowState.Normal
 		Me.Name = "Dialog1"
-		CancelButton_Renamed.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		CancelButton_Renamed.Text = "Close"
-		CancelButton_Renamed.Size = New System.Drawing.Size(81, 25)
-		CancelButton_Renamed.Location = New System.Drawing.Point(238, 84)
-		CancelButton_Renamed.TabIndex = 1
-		CancelButton_Renamed.BackColor = System.Drawing.SystemColors.Control
-		CancelButton_Renamed.CausesValidation = True
-		CancelButton_Renamed.Enabled = True
-		CancelButton_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-		CancelButton_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-		CancelButton_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-		CancelButton_Renamed.TabStop = True
-		CancelButton_Renamed.Name = "CancelButton_Renamed"
+		CloseButton.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+		CloseButton.Text = "Close"
+		CloseButton.Size = New System.Drawing.Size(81, 25)
+		CloseButton.Location = New System.Drawing.Point(238, 84)
+		CloseButton.TabIndex = 1
+		CloseButton.BackColor = System.Drawing.SystemColors.Control
+		CloseButton.CausesValidation = True
+		CloseButton.Enabled = True
+		CloseButton.ForeColor = System.Drawing.SystemColors.ControlText
+		CloseButton.Cursor = System.Windows.Forms.Cursors.Default
+		CloseButton.RightToLeft = System.Windows.Forms.RightToLeft.No
+		CloseButton.TabStop = True
+		CloseButton.Name = "CloseButton"
 		OKButton.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		OKButton.Text = "&Clear External Flash"
 		OKButton.Size = New System.Drawing.Size(130, 25)
@@ -94,7 +94,7 @@ Partial Class Dialog1
 		Label1.AutoSize = False
 		Label1.BorderStyle = System.Windows.Forms.BorderStyle.None
 		Label1.Name = "Label1"
-		Me.Controls.Add(CancelButton_Renamed)
+		Me.Controls.Add(CloseButton)
 		Me.Controls.Add(OKButton)
 		Me.Controls.Add(Label1)
 		Me.ResumeLayout(False)

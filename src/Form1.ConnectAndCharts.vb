@@ -356,7 +356,7 @@ Partial Friend Class Form1
         CreateChart(0, 1, s)
 
         gLastFileNumber = getLastFileNumber()
-        HScroll_Renamed.Minimum = 1
+        HScrollPage.Minimum = 1
         Winsock1.RemoteIP = ""
         HCMPointer = 0
         flashMode = 0
@@ -449,7 +449,7 @@ ErrorHandler:
 	End Sub
 	
 	Private Sub HScroll_Change(ByVal newScrollValue As Integer)
-        readLFile(CShort(HScroll_Renamed.Value), False, False)
+        readLFile(CShort(HScrollPage.Value), False, False)
     End Sub
 	
 	Public Sub mnuAbout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAbout.Click
@@ -509,7 +509,7 @@ ErrorHandler:
 	Private Sub Winsock1_HandleError(ByVal sender As Winsock_Control.Winsock, ByVal Description As String, ByVal Method As String, ByVal myEx As String) Handles Winsock1.HandleError
         gLastComMessage = "Socket Busy. Please Re-Try"
 	End Sub
-    Sub processMessage(ByRef msg As String, ByRef noSave As Boolean, ByRef reset_Renamed As Boolean, ByRef startTime As Short, ByRef startRow As Short)
+    Sub processMessage(ByRef msg As String, ByRef noSave As Boolean, ByRef reset As Boolean, ByRef startTime As Short, ByRef startRow As Short)
         Dim eChk, sChk As Short
         Dim k As Integer
         Dim item As String
@@ -620,36 +620,36 @@ ErrorHandler:
 		
 		' The column order of this row must match the indexes CreateCharts reads: 1-3 line, 4-6
 		' phase, 7-9 current, 10 power, 11 frequency. Column 0 is the time.
-		Dim value3 As String = ""
+		Dim readings As String = ""
         ' The device sends tenths, so a raw 2305 shows as "230.5" and a raw 500 frequency shows as
         ' "50.0".
         unit = VB6.Format(gV(5) / 10, "##0.0")
-        value3 = unit & ","
+        readings = unit & ","
         _lblU_0.Text = VB6.Format((gV(5) / 10), "##0.0") ' L1-L2
         lblU(1).Text = VB6.Format((gV(6) / 10), "##0.0")
-        value3 = value3 & lblU(1).Text & ","
+        readings = readings & lblU(1).Text & ","
         lblU(2).Text = VB6.Format((gV(7) / 10), "##0.0")
-        value3 = value3 & lblU(2).Text & ","
+        readings = readings & lblU(2).Text & ","
         lblU(5).Text = VB6.Format((gV(13) / 10), "##0.0")
-        value3 = value3 & lblU(5).Text & ","
+        readings = readings & lblU(5).Text & ","
         lblU(4).Text = VB6.Format((gV(14) / 10), "##0.0")
-        value3 = value3 & lblU(4).Text & ","
+        readings = readings & lblU(4).Text & ","
         lblU(3).Text = VB6.Format((gV(15) / 10), "##0.0")
-        value3 = value3 & lblU(3).Text & ","
+        readings = readings & lblU(3).Text & ","
         lblA(0).Text = VB6.Format((gV(8) / 10), "##0.0")
-        value3 = value3 & lblA(0).Text & ","
+        readings = readings & lblA(0).Text & ","
         lblA(1).Text = VB6.Format((gV(9) / 10), "##0.0")
-        value3 = value3 & lblA(1).Text & ","
+        readings = readings & lblA(1).Text & ","
         lblA(2).Text = VB6.Format((gV(10) / 10), "##0.0")
-        value3 = value3 & lblA(2).Text & ","
+        readings = readings & lblA(2).Text & ","
         lblKW(0).Text = VB6.Format((gV(11) / 10), "####0")
-        value3 = value3 & lblKW(0).Text & ","
+        readings = readings & lblKW(0).Text & ","
         lblFreq(0).Text = VB6.Format((gV(12) / 10), "00.0")
-        value3 = value3 & lblFreq(0).Text
+        readings = readings & lblFreq(0).Text
         ' File replay adds the row to the graph and to chartArray, but never writes it back to
         ' disk.
         If noSave Then
-            If reset_Renamed Then
+            If reset Then
                 addDataTograph(msg, gCurrentChart, True, startTime, startRow, gRowCount)
             Else
                 addDataTograph(msg, gCurrentChart, False, startTime, startRow, gRowCount)
@@ -657,7 +657,7 @@ ErrorHandler:
             elem = Int(timeNow)
             ' The elapsed seconds are zero-padded to six digits, so 75 becomes "000075" in column
             ' 0.
-            chartArray.Add(Trim(VB6.Format(elem, "000000")) & "," & value3)
+            chartArray.Add(Trim(VB6.Format(elem, "000000")) & "," & readings)
         End If
         If noSave = False Then
             k = TimerRequest.Interval
@@ -667,9 +667,9 @@ ErrorHandler:
             If Not gReadFileMode Then saveMessage(msg)
             elem = Int(timeNow)
 
-            If Not gReadFileMode Then saveCSVMessage(Trim(VB6.Format(elem, "000000")) & "," & value3)
+            If Not gReadFileMode Then saveCSVMessage(Trim(VB6.Format(elem, "000000")) & "," & readings)
             TimerRequest.Interval = 1000
-            chartArray.Add(Trim(VB6.Format(elem, "000000")) & "," & value3)
+            chartArray.Add(Trim(VB6.Format(elem, "000000")) & "," & readings)
             CreateCharts(True, 1)
         End If
 

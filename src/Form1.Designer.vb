@@ -12,7 +12,7 @@ Partial Class Form1
     Public WithEvents _lblU_3 As System.Windows.Forms.Label
     Public WithEvents frameV2 As System.Windows.Forms.GroupBox
     Public WithEvents cmdGet As System.Windows.Forms.Button
-    Public WithEvents HScroll_Renamed As System.Windows.Forms.HScrollBar
+    Public WithEvents HScrollPage As System.Windows.Forms.HScrollBar
     Public WithEvents TimerRequest As System.Windows.Forms.Timer
     Public WithEvents _StatusBar1_Panel1 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents _StatusBar1_Panel2 As System.Windows.Forms.ToolStripStatusLabel

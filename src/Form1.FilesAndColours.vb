@@ -158,7 +158,7 @@ errHand:
     End Sub
 
 
-    Private Sub addDataTograph(ByRef msg As String, ByRef ref As Short, ByRef reset_Renamed As Boolean, ByRef startTime As Short, ByRef startRow As Short, ByRef rowCount As Short)
+    Private Sub addDataTograph(ByRef msg As String, ByRef ref As Short, ByRef reset As Boolean, ByRef startTime As Short, ByRef startRow As Short, ByRef rowCount As Short)
         Dim tempRow As Short
         Dim tempS, tempV As String
 
@@ -166,7 +166,7 @@ errHand:
 
 
         If gChartColumn = 0 Then gChartColumn = 1
-        If reset_Renamed = True Then
+        If reset = True Then
             gChartColumn = startTime
             gChartRow = startRow ' Note we dont reset after the first time
             CreateChart(ref, startTime, rowCount)
@@ -400,10 +400,10 @@ errHand:
         If page = gPages Then
             page = 0  ' gets last page but zero
         End If
-        HScroll_Renamed.Minimum = 1
+        HScrollPage.Minimum = 1
         ' A scrollbar's reachable Value tops out at Maximum - LargeChange + 1, so this lets Value
         ' reach gPages.
-        HScroll_Renamed.Maximum = gPages + HScroll_Renamed.LargeChange - 1
+        HScrollPage.Maximum = gPages + HScrollPage.LargeChange - 1
 
         ' normal operation
         If page = 0 Then ' We want the latest data point
@@ -419,7 +419,7 @@ errHand:
             '  display page information     
             lblPage.Text = "Page " + Trim(CStr(gPages)) + " of " + Trim(CStr(gPages))
 
-            HScroll_Renamed.Value = gPages
+            HScrollPage.Value = gPages
 
 
         Else
@@ -551,7 +551,7 @@ errHand:
 
     End Sub
 
-    Private Sub HScroll_Renamed_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles HScroll_Renamed.Scroll
+    Private Sub HScrollPage_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles HScrollPage.Scroll
         Select Case eventArgs.Type
         ' Only EndScroll is handled, so a drag redraws once when released rather than on every
         ' step.

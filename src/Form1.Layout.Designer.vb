@@ -19,7 +19,7 @@ Partial Friend Class Form1
         Me.mnuRead = New System.Windows.Forms.ToolStripMenuItem()
         Me.EngineersDetaiilsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SetDefaultScalesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.NewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
         Me.RegisterProductToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuReadLastFile = New System.Windows.Forms.ToolStripMenuItem()
@@ -55,7 +55,7 @@ Partial Friend Class Form1
         Me._lblU_4 = New System.Windows.Forms.Label()
         Me._lblU_3 = New System.Windows.Forms.Label()
         Me.cmdGet = New System.Windows.Forms.Button()
-        Me.HScroll_Renamed = New System.Windows.Forms.HScrollBar()
+        Me.HScrollPage = New System.Windows.Forms.HScrollBar()
         Me.TimerRequest = New System.Windows.Forms.Timer(Me.components)
         Me.StatusBar1 = New System.Windows.Forms.StatusStrip()
         Me._StatusBar1_Panel1 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -215,7 +215,7 @@ Partial Friend Class Form1
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSave, Me.mnuRead, Me.EngineersDetaiilsToolStripMenuItem, Me.SetDefaultScalesToolStripMenuItem, Me.ToolStripMenuItem2, Me.ToolStripMenuItem1, Me.RegisterProductToolStripMenuItem, Me.mnuReadLastFile, Me.mnuDummy, Me.mnuStartFlash, Me.mnuStopFlash, Me.mnuClearFlash, Me.mnuDummy1, Me.mnuExit})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSave, Me.mnuRead, Me.EngineersDetaiilsToolStripMenuItem, Me.SetDefaultScalesToolStripMenuItem, Me.NewToolStripMenuItem, Me.ToolStripMenuItem1, Me.RegisterProductToolStripMenuItem, Me.mnuReadLastFile, Me.mnuDummy, Me.mnuStartFlash, Me.mnuStopFlash, Me.mnuClearFlash, Me.mnuDummy1, Me.mnuExit})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Size = New System.Drawing.Size(35, 20)
         Me.mnuFile.Text = "File"
@@ -245,11 +245,11 @@ Partial Friend Class Form1
         Me.SetDefaultScalesToolStripMenuItem.Size = New System.Drawing.Size(287, 22)
         Me.SetDefaultScalesToolStripMenuItem.Text = "Set Default Scales"
         '
-        'ToolStripMenuItem2
+        'NewToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(287, 22)
-        Me.ToolStripMenuItem2.Text = "New (Reset to Default)"
+        Me.NewToolStripMenuItem.Name = "NewToolStripMenuItem"
+        Me.NewToolStripMenuItem.Size = New System.Drawing.Size(287, 22)
+        Me.NewToolStripMenuItem.Text = "New (Reset to Default)"
         '
         'ToolStripMenuItem1
         '
@@ -581,20 +581,20 @@ Partial Friend Class Form1
         Me.cmdGet.UseVisualStyleBackColor = False
         Me.cmdGet.Visible = False
         '
-        'HScroll_Renamed
+        'HScrollPage
         '
-        Me.HScroll_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-        Me.HScroll_Renamed.LargeChange = 1
-        Me.HScroll_Renamed.Location = New System.Drawing.Point(780, -6)
-        Me.HScroll_Renamed.Maximum = 10
-        Me.HScroll_Renamed.Minimum = 1
-        Me.HScroll_Renamed.Name = "HScroll_Renamed"
-        Me.HScroll_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.HScroll_Renamed.Size = New System.Drawing.Size(81, 17)
-        Me.HScroll_Renamed.TabIndex = 20
-        Me.HScroll_Renamed.TabStop = True
-        Me.HScroll_Renamed.Value = 1
-        Me.HScroll_Renamed.Visible = False
+        Me.HScrollPage.Cursor = System.Windows.Forms.Cursors.Default
+        Me.HScrollPage.LargeChange = 1
+        Me.HScrollPage.Location = New System.Drawing.Point(780, -6)
+        Me.HScrollPage.Maximum = 10
+        Me.HScrollPage.Minimum = 1
+        Me.HScrollPage.Name = "HScrollPage"
+        Me.HScrollPage.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.HScrollPage.Size = New System.Drawing.Size(81, 17)
+        Me.HScrollPage.TabIndex = 20
+        Me.HScrollPage.TabStop = True
+        Me.HScrollPage.Value = 1
+        Me.HScrollPage.Visible = False
         '
         'TimerRequest
         '
@@ -651,7 +651,7 @@ Partial Friend Class Form1
         Me.frameGraph.Controls.Add(Me.UserControl11)
         Me.frameGraph.Controls.Add(Me.FrameSpeed)
         Me.frameGraph.Controls.Add(Me.Frame1)
-        Me.frameGraph.Controls.Add(Me.HScroll_Renamed)
+        Me.frameGraph.Controls.Add(Me.HScrollPage)
         Me.frameGraph.ForeColor = System.Drawing.SystemColors.ControlText
         Me.frameGraph.Location = New System.Drawing.Point(79, 213)
         Me.frameGraph.Name = "frameGraph"

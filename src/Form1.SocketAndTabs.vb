@@ -96,7 +96,7 @@ Partial Class Form1
         gResetGraph = True
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
         Dim result As MsgBoxResult = MsgBox("Are you sure you want to reset all the settings?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Change Settings")
         Dim regname, regcompany, key As String
 

@@ -90,7 +90,7 @@ Partial Friend Class Form1
 	Public WithEvents Winsock1 As Winsock_Control.Winsock
 	Public WithEvents TimerProcessMessage As System.Windows.Forms.Timer
 	Public WithEvents ResetGraphToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-	Public WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents NewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents UserControl11 As LoadView.UserControl1
 	Public WithEvents TabControl1 As System.Windows.Forms.TabControl
 	Public WithEvents TabPage1 As System.Windows.Forms.TabPage

@@ -185,7 +185,7 @@ Public Class DialogTests
             End Sub)
         Expect("Change Settings", "Yes")
         Expect("Reset Changes", "OK")
-        Run(Sub() main.ToolStripMenuItem2.PerformClick())
+        Run(Sub() main.NewToolStripMenuItem.PerformClick())
         Assert.True(Answered())
         Run(Sub()
                 Settings.Reload()
