@@ -65,8 +65,6 @@ Public Class DialogSet
                 gsFm = tempflm
         End Select
 
-        tempfl = 0
-        
         My.Settings.Save()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
 

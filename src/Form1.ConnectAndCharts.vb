@@ -73,10 +73,7 @@ Partial Friend Class Form1
 		gTotalReadCount = 0
 		gSavedFile = False
 		pBar.Value = 0
-		Dim status As String = "Socket Disconnected"
-		' The fixed text is replaced by the socket state before it is stored.
-		status = CStr(Winsock1.GetState)
-		gLastComMessage = status
+		gLastComMessage = CStr(Winsock1.GetState)
 	End Sub
 
 	Private Sub cmdDisconnect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDisconnect.Click
@@ -326,7 +323,6 @@ Partial Friend Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim c As Single
         Dim s As Short
         gUnregisitertext = "Braneto Products Load View (Unregistered Version)"
         gRegisterText = "Braneto Products Load View (Registered Version)"
@@ -337,7 +333,6 @@ Partial Friend Class Form1
         TimerRequest.Interval = 1000
         gLastMs = TimerRequest.Interval
         s = 1
-        c = 39.464214F
         comGraph.Items.Clear()
 
 
@@ -511,16 +506,13 @@ ErrorHandler:
 	End Sub
     Sub processMessage(ByRef msg As String, ByRef noSave As Boolean, ByRef reset As Boolean, ByRef startTime As Short, ByRef startRow As Short)
         Dim eChk, sChk As Short
-        Dim k As Integer
         Dim item As String
 
-        Dim unit As String
         Dim len1 As Short
         Dim cnt As Short
         Dim msgHex As String
         Dim timeText As String
         Dim spot As Short
-        Dim value(20) As Single
         Dim elem As Integer
 
         len1 = Len(msg)
@@ -605,15 +597,13 @@ ErrorHandler:
 			' characters, the length kept above.
 			For cnt = 1 To 4
                 item = "&H" & VB.Mid(msg, spot, 2)
-				value(cnt) = CSng(item)
-				gV(cnt) = value(cnt)
+				gV(cnt) = CSng(item)
 				spot = spot + 2
             Next
             spot = 9
 			For cnt = 5 To 16
                 item = "&H" & VB.Mid(msg, spot, 4)
-				value(cnt) = CSng(item)
-				gV(cnt) = value(cnt) 
+				gV(cnt) = CSng(item)
 				spot = spot + 4
 			Next 
 		End If
@@ -623,8 +613,7 @@ ErrorHandler:
 		Dim readings As String = ""
         ' The device sends tenths, so a raw 2305 shows as "230.5" and a raw 500 frequency shows as
         ' "50.0".
-        unit = VB6.Format(gV(5) / 10, "##0.0")
-        readings = unit & ","
+        readings = VB6.Format(gV(5) / 10, "##0.0") & ","
         _lblU_0.Text = VB6.Format((gV(5) / 10), "##0.0") ' L1-L2
         lblU(1).Text = VB6.Format((gV(6) / 10), "##0.0")
         readings = readings & lblU(1).Text & ","
@@ -660,9 +649,8 @@ ErrorHandler:
             chartArray.Add(Trim(VB6.Format(elem, "000000")) & "," & readings)
         End If
         If noSave = False Then
-            k = TimerRequest.Interval
             ' The request timer is slowed to 10 s while the files are written. Afterwards it is
-            ' set to a fixed 1000, not to the value held in k.
+            ' set to a fixed 1000, not back to the interval it had.
             TimerRequest.Interval = 10000
             If Not gReadFileMode Then saveMessage(msg)
             elem = Int(timeNow)

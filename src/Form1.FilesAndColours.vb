@@ -9,8 +9,6 @@ Partial Friend Class Form1
         Dim msg As String
         ' holding string for messages
         msg = ""
-        Dim Start As String
-        Start = ""
 
         ' Select Case takes the first matching range, so 10 falls to target 2 and 50 to 2. The
         ' import interval grows with total ticks; after 200 ticks, Form2.importLastData runs every
@@ -37,7 +35,6 @@ Partial Friend Class Form1
         gReadCount = gReadCount + 1
         gTotalReadCount = gTotalReadCount + 1
 
-        Start = CStr(Winsock1.GetState)
         If Winsock1.GetState = Winsock_Control.WinsockStates.winConnected Then
             If flashMode = 0 Then
                 ' A new "?" request goes out only if the last one was answered or more than 10
@@ -231,7 +228,7 @@ errHand:
                     Form2.pB2.Value = Form2.pB2.Value + 1
                     tempNum = 0
                 Else
-                    tempNum = CShort((tempNum + 1))
+                    tempNum = tempNum + 1
                 End If
             Else
                 Form2.pB2.Value = 1

@@ -74,8 +74,6 @@ Friend Partial Class Form2
             exportData(FileName)
         End If
         If (mode = 1) Then
-            Dim tGraph As ZedGraph.GraphPane
-            tGraph = Form1.Zg4.GraphPane
             ' Curves and drawn objects are cleared before reading so the new charts are not drawn
             ' over the old ones.
             Form1.Zg4.GraphPane.CurveList.Clear()
@@ -102,12 +100,7 @@ Friend Partial Class Form2
             Exit Sub
         End Try
         s = Form3.txtData.Text
-        Dim tlen As Long
-        tlen = s.Length
-        Dim d As Double
-        d = tlen / 57
-        tlen = CLng(d)
-        Dim rd(tlen + 10) As String
+        Dim rd() As String
         rd = s.Split(vbLf)
         Dim rdlen As Integer
         rdlen = rd.Length
