@@ -133,7 +133,7 @@ Partial Friend Class Form1
         Dim SingleChart As Boolean
         Dim row1, row2, row3 As Short
         row1 = 1
-        row1 = 2
+        row2 = 2
         row3 = 3
         SingleChart = False ' single line single color chart
         Dim seriesLabel1 As String = "Line 1"
