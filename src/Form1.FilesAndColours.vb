@@ -35,7 +35,7 @@ Partial Friend Class Form1
         gReadCount = gReadCount + 1
         gTotalReadCount = gTotalReadCount + 1
 
-        If Winsock1.GetState = Winsock_Control.WinsockStates.winConnected Then
+        If Winsock1.GetState = Winsock_Control.WinsockStates.Connected Then
             If flashMode = 0 Then
                 ' A new "?" request goes out only if the last one was answered or more than 10
                 ' ticks passed without a reply.

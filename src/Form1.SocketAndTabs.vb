@@ -65,7 +65,7 @@ Partial Class Form1
 
         Select Case Winsock1.GetState
             Case WinsockStates.Connected
-                Winsock1.Send("?" + Chr(13))
+                Winsock1.Send("?" + vbCr)
 
             Case Else
         End Select
@@ -378,7 +378,7 @@ Partial Class Form1
             Case 57 'real records
 
 
-                message = Trim(message) & Trim(VB6.Format(iHandle, "000000")) & Chr(13)
+                message = Trim(message) & Trim(VB6.Format(iHandle, "000000")) & vbCr
 
 
                 If gotMessage = True Then

@@ -12,7 +12,6 @@ Namespace Winsock_Control
         Closed = 0
         Connecting = 6
         Connected = 7
-        winConnected = 7
     End Enum
 
     Public Class Winsock
