@@ -156,8 +156,7 @@ errHand:
 
 
     Private Sub addDataTograph(ByRef msg As String, ByRef ref As Short, ByRef reset As Boolean, ByRef startTime As Short, ByRef startRow As Short, ByRef rowCount As Short)
-        Dim tempRow As Short
-        Dim tempS, tempV As String
+        Dim tempS As String
 
         If gChartRow = 0 Then gChartRow = 1
 

@@ -192,7 +192,6 @@ Partial Class Form1
     Private Sub TabControl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.Click
 
         Dim tab As Short
-        Dim chartMode As Short
         Dim COLUMNEND As Short
 
         COLUMNEND = 24
