@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Lets the user pick a marker code for each of three lines. The codes in OK_Button_Click and
-''' DialogSym_VisibleChanged must match pair for pair, or a saved choice reopens on a different button.
+''' DialogSym_VisibleChanged must match pair for pair, or a saved choice reopens on a different
+''' button.
 ''' </summary>
 Public Class DialogSym
 
